@@ -1,0 +1,3 @@
+Public Class HelpInfo
+
+End Class

@@ -1,0 +1,167 @@
+Imports System.IO
+Imports System.Net.Sockets
+Imports System.Threading
+Imports System.Windows.Forms
+Imports TCPIP_simple
+Imports Xunit
+
+'One host stand-in serves one client at a time, so the tests run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+'Each test opens Form1 as the program does (its My.Forms default instance) and clicks its buttons,
+'with the host stand-in from stubs/ as the peer on port 1024.
+Public Class Form1Tests
+    Implements IDisposable
+
+    Private ReadOnly Form As Form1
+
+    Shared Sub New()
+        Dim Host As New Thread(Sub()
+                                   Try
+                                       Global.HostStandIn.HostStandIn.Main()
+                                   Catch ex As SocketException 'a stand-in already runs on the port
+                                   End Try
+                               End Sub) With {.IsBackground = True}
+        Host.Start()
+        For Attempt = 1 To 100 'wait until the port takes connections
+            Try
+                Using Probe As New TcpClient("localhost", 1024)
+                End Using
+                Exit For
+            Catch ex As SocketException
+                Thread.Sleep(50)
+            End Try
+        Next
+    End Sub
+
+    Public Sub New()
+        Form = TCPIP_simple.My.MyProject.Forms.Form1
+        Form.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Close()
+    End Sub
+
+    Private Shared Sub PumpUntil(ByVal Done As Func(Of Boolean), Optional ByVal Seconds As Integer = 10)
+        Dim Deadline = DateTime.Now.AddSeconds(Seconds)
+        Do Until Done() OrElse DateTime.Now > Deadline
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+    End Sub
+
+    Private Function CalcRows() As String()
+        Return Form.txtCalcRec.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    <Fact>
+    Public Sub MainFormOpensWithLogoAndIcon()
+        Assert.True(Form.Visible)
+        Assert.NotNull(Form.PictureBox1.Image)
+        Assert.Equal(16, Form.Icon.Width)
+    End Sub
+
+    <Fact>
+    Public Sub HelpOpensHelpInfoWithItsText()
+        Form.btnHelp.PerformClick()
+        Dim Help = Application.OpenForms.OfType(Of HelpInfo)().Single()
+        Assert.True(Help.Visible)
+        Assert.Contains("Write to File", Help.txtHelp.Text)
+        Help.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ConnectEnablesButtonsAndDisconnectClosesTheConnection()
+        Form.btnConnect.PerformClick()
+        Assert.True(Form.btnSend.Enabled AndAlso Form.btnRun.Enabled AndAlso Form.btnStartCalc.Enabled)
+        Assert.False(Form.btnConnect.Enabled)
+        Form.btnDisconnect.PerformClick()
+        Assert.False(Form.btnSend.Enabled OrElse Form.btnRun.Enabled OrElse Form.btnStartCalc.Enabled)
+        'the stand-in answers a new client only once the old connection is closed
+        Form.btnConnect.PerformClick()
+        Form.txtSend.Text = "after;reconnect;"
+        Form.btnSend.PerformClick()
+        Assert.StartsWith("after;reconnect;", Form.txtReceive.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SendShowsTheReplyAndClearEmptiesReceive()
+        Form.btnConnect.PerformClick()
+        Form.txtSend.Text = "query;one;"
+        Form.btnSend.PerformClick()
+        Assert.StartsWith("query;one; ", Form.txtReceive.Text)
+        Dim Shown = Form.txtReceive.Text
+        Form.txtSend.Text = ""
+        Form.btnSend.PerformClick()
+        Assert.Equal(Shown, Form.txtReceive.Text)
+        Form.btnClearRec.PerformClick()
+        Assert.Equal("", Form.txtReceive.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CaptureRunAndStopSendTheirCommands()
+        Form.btnConnect.PerformClick()
+        Form.btnRun.PerformClick()
+        Form.btnStop.PerformClick()
+        Dim Lines = Form.txtReceive.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.StartsWith("cmode;r; running", Lines(0))
+        Assert.StartsWith("cmode;s; stopped", Lines(1))
+    End Sub
+
+    <Fact>
+    Public Sub CalcLoopRunsTheSetCyclesAndAppendsThemToTheFile()
+        Dim Path = IO.Path.GetTempFileName()
+        File.Delete(Path)
+        Form.btnConnect.PerformClick()
+        Form.txtCalc1.Text = "calc;a;"
+        Form.txtCalc3.Text = "calc;b;"
+        Form.numCycles.Value = 3
+        Form.numInterval.Value = Form.numInterval.Minimum
+        Form.txtFolder.Text = Path
+        Form.chkWriteToFile.Checked = True
+        Form.chkTimeStamp.Checked = True
+        Form.btnStartCalc.PerformClick()
+        PumpUntil(Function() Form.btnCreateFile.Enabled)
+        Assert.Equal("3", Form.lblLoopValue.Text)
+        Dim Rows = CalcRows()
+        Assert.Equal(3, Rows.Length)
+        For Each Row In Rows
+            Dim Cells = Row.Split(vbTab)
+            Assert.Equal(3, Cells.Length)
+            Assert.Matches("^\d\d-\d\d-\d{4} \d\d:\d\d:\d\d$", Cells(0))
+            Assert.StartsWith("calc;a; ", Cells(1))
+            Assert.StartsWith("calc;b; ", Cells(2))
+        Next
+
+        Form.chkTimeStamp.Checked = False
+        Form.btnStartCalc.PerformClick()
+        PumpUntil(Function() Form.btnCreateFile.Enabled AndAlso CalcRows().Length = 6)
+        Dim Logged = File.ReadAllLines(Path)
+        File.Delete(Path)
+        Assert.Equal(8, Logged.Length)
+        Assert.Equal("Timestamp" & vbTab & "calc;a;" & vbTab & "calc;b;", Logged(0))
+        Assert.Equal(Rows, Logged.Skip(1).Take(3))
+        Assert.Equal("calc;a;" & vbTab & "calc;b;", Logged(4))
+        Assert.Equal(CalcRows().Skip(3), Logged.Skip(5))
+        Assert.Equal(2, Logged(7).Split(vbTab).Length)
+    End Sub
+
+    <Fact>
+    Public Sub StopEndsALoopOfZeroCyclesAndClearEmptiesTheResults()
+        Form.btnConnect.PerformClick()
+        Form.txtCalc1.Text = "calc;a;"
+        Form.numCycles.Value = 0
+        Form.numInterval.Value = Form.numInterval.Minimum
+        Form.btnStartCalc.PerformClick()
+        PumpUntil(Function() CalcRows().Length >= 3)
+        Form.btnStopCalc.PerformClick()
+        Dim Count = CalcRows().Length
+        PumpUntil(Function() False, 1)
+        Assert.Equal(Count, CalcRows().Length)
+        Assert.True(Form.btnCreateFile.Enabled)
+        Form.btnClearCalc.PerformClick()
+        Assert.Equal("", Form.txtCalcRec.Text)
+    End Sub
+End Class
