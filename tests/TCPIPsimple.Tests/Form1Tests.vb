@@ -112,14 +112,14 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub CalcLoopRunsTheSetCyclesAndAppendsThemToTheFile()
-        Dim Path = IO.Path.GetTempFileName()
-        File.Delete(Path)
+        Dim LogFile = Path.GetTempFileName()
+        File.Delete(LogFile)
         Form.btnConnect.PerformClick()
         Form.txtCalc1.Text = "calc;a;"
         Form.txtCalc3.Text = "calc;b;"
         Form.numCycles.Value = 3
         Form.numInterval.Value = Form.numInterval.Minimum
-        Form.txtFolder.Text = Path
+        Form.txtFolder.Text = LogFile
         Form.chkWriteToFile.Checked = True
         Form.chkTimeStamp.Checked = True
         Form.btnStartCalc.PerformClick()
@@ -138,8 +138,8 @@ Public Class Form1Tests
         Form.chkTimeStamp.Checked = False
         Form.btnStartCalc.PerformClick()
         PumpUntil(Function() Form.btnCreateFile.Enabled AndAlso CalcRows().Length = 6)
-        Dim Logged = File.ReadAllLines(Path)
-        File.Delete(Path)
+        Dim Logged = File.ReadAllLines(LogFile)
+        File.Delete(LogFile)
         Assert.Equal(8, Logged.Length)
         Assert.Equal("Timestamp" & vbTab & "calc;a;" & vbTab & "calc;b;", Logged(0))
         Assert.Equal(Rows, Logged.Skip(1).Take(3))
