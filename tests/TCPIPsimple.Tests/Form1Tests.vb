@@ -52,8 +52,12 @@ Public Class Form1Tests
         Loop
     End Sub
 
+    Private Shared Function Lines(ByVal Box As TextBox) As String()
+        Return Box.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
     Private Function CalcRows() As String()
-        Return Form.txtCalcRec.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+        Return Lines(Form.txtCalcRec)
     End Function
 
     <Fact>
@@ -105,9 +109,9 @@ Public Class Form1Tests
         Form.btnConnect.PerformClick()
         Form.btnRun.PerformClick()
         Form.btnStop.PerformClick()
-        Dim Lines = Form.txtReceive.Text.Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
-        Assert.StartsWith("cmode;r; running", Lines(0))
-        Assert.StartsWith("cmode;s; stopped", Lines(1))
+        Dim Replies = Lines(Form.txtReceive)
+        Assert.StartsWith("cmode;r; running", Replies(0))
+        Assert.StartsWith("cmode;s; stopped", Replies(1))
     End Sub
 
     <Fact>
