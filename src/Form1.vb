@@ -33,7 +33,7 @@ Partial Public Class Form1
         Try
             Client = New TcpClient("localhost", PortNum) 'connect to localhost via the port
             ButtonEnable() 'enable all buttons
-            ' Clearing the error flag lets timer ticks run calculation cycles again.
+            ' Clearing the error flag lets calculation cycles run again.
             TrapComError = False 'no longer in error state
         Catch
             MsgBox("BeamView TCP/IP connection is not available. Please check remote settings in BeamView.", MsgBoxStyle.Exclamation, Me.Text) 'warning message
@@ -42,6 +42,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub btnDisconnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisconnect.Click
+        If Timer1.Enabled Then 'stop a running calculation loop
+            StopCalcLoop()
+        End If
         Client.Close() 'disconnect
         ButtonDisable() 'disable all except connect button
     End Sub
@@ -83,6 +86,7 @@ Partial Public Class Form1
         Catch
             ' A failed read closes the connection, stops the calculation loop and disables the
             ' buttons.
+            Reply = "" 'a failed read has no reply
             ErrorTrap()
 
         End Try
@@ -103,6 +107,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        StopCalcLoop() 'stop any loops and close the log file
         If Connected Then 'may need to close if still connected
             Client.Close()
         End If
@@ -156,26 +161,30 @@ Partial Public Class Form1
             ReadData() 'read return data
             ReplyString = Reply
         End If
-        If Not txtCalc2.Text = "" Then 'check to make sure there is something to send
+        If Not txtCalc2.Text = "" And Not TrapComError Then 'check to make sure there is something to send
             SendData(txtCalc2.Text) 'send data to host server
             ReadData() 'read return data
             ReplyString += (vbTab & Reply)
         End If
-        If Not txtCalc3.Text = "" Then 'check to make sure there is something to send
+        If Not txtCalc3.Text = "" And Not TrapComError Then 'check to make sure there is something to send
             SendData(txtCalc3.Text) 'send data to host server
             ReadData() 'read return data
             ReplyString += (vbTab & Reply)
         End If
-        If Not txtCalc4.Text = "" Then 'check to make sure there is something to send
+        If Not txtCalc4.Text = "" And Not TrapComError Then 'check to make sure there is something to send
             SendData(txtCalc4.Text) 'send data to host server
             ReadData() 'read return data
             ReplyString += (vbTab & Reply)
         End If
-        If Not txtCalc5.Text = "" Then 'check to make sure there is something to send
+        If Not txtCalc5.Text = "" And Not TrapComError Then 'check to make sure there is something to send
             SendData(txtCalc5.Text) 'send data to host server
             ReadData() 'read return data
             ReplyString += (vbTab & Reply)
 
+        End If
+
+        If TrapComError Then 'a lost connection ends the cycle without a row
+            Exit Sub
         End If
 
         If chkTimeStamp.Checked Then
@@ -237,6 +246,9 @@ Partial Public Class Form1
         End If
 
         SendRecCalcs()
+        If TrapComError Then 'ErrorTrap has stopped the loop
+            Exit Sub
+        End If
 
 
         ' Both 0 (run indefinitely) and any count above 1 start the timer; only exactly 1 finishes
@@ -280,6 +292,9 @@ Partial Public Class Form1
         End If
         LoopNum += 1 'increment counter
         SendRecCalcs()
+        If TrapComError Then 'ErrorTrap has stopped the loop
+            Exit Sub
+        End If
         lblLoopValue.Text = LoopNum 'display in label
         Timer1.Interval = CalcInterval()
 

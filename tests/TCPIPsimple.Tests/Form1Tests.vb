@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Net.Sockets
+Imports System.Reflection
 Imports System.Threading
 Imports System.Windows.Forms
 Imports TCPIP_simple
@@ -167,5 +168,47 @@ Public Class Form1Tests
         Assert.True(Form.btnCreateFile.Enabled)
         Form.btnClearCalc.PerformClick()
         Assert.Equal("", Form.txtCalcRec.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ALostConnectionDisconnectOrClosingTheWindowEndsTheLoopAndClosesTheFile()
+        Dim LogFile = Path.GetTempFileName()
+        File.Delete(LogFile)
+        Dim Warnings = 0
+        Dim Closer As New Windows.Forms.Timer With {.Interval = 50, .Enabled = True} 'answers each warning box
+        AddHandler Closer.Tick, Sub()
+                                    For Each Box In Application.OpenForms.OfType(Of Form)().Where(Function(F) F IsNot Form AndAlso F.Text = Form.Text).ToList()
+                                        Warnings += 1
+                                        Box.Close()
+                                    Next
+                                End Sub
+        Form.btnConnect.PerformClick()
+        Form.txtCalc1.Text = "calc;a;"
+        Form.txtCalc2.Text = "calc;b;"
+        Form.txtCalc3.Text = "calc;c;"
+        Form.numCycles.Value = 0
+        Form.numInterval.Value = Form.numInterval.Minimum
+        Form.txtFolder.Text = LogFile
+        Form.chkWriteToFile.Checked = True
+        Form.btnStartCalc.PerformClick()
+        'the connection drops under the running loop
+        CType(GetType(Form1).GetField("Client", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Form), TcpClient).Close()
+        PumpUntil(Function() Form.btnConnect.Enabled)
+        Form.btnConnect.PerformClick()
+        PumpUntil(Function() False, 1)
+        Assert.Equal(1, Warnings)
+        Assert.Single(CalcRows())
+        Assert.Equal(2, File.ReadAllLines(LogFile).Length)
+
+        Form.btnStartCalc.PerformClick()
+        Form.btnDisconnect.PerformClick()
+        Assert.Equal(4, File.ReadAllLines(LogFile).Length)
+
+        Form.btnConnect.PerformClick()
+        Form.btnStartCalc.PerformClick()
+        Form.Close()
+        Assert.Equal(6, File.ReadAllLines(LogFile).Length)
+        File.Delete(LogFile)
+        Closer.Dispose()
     End Sub
 End Class
