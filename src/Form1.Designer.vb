@@ -61,7 +61,7 @@ Partial Class Form1
         Me.radFileOpen = New System.Windows.Forms.RadioButton()
         Me.txtCalcRec = New System.Windows.Forms.TextBox()
         Me.btnClearCalc = New System.Windows.Forms.Button()
-        Me.grpCacl = New System.Windows.Forms.GroupBox()
+        Me.grpCalc = New System.Windows.Forms.GroupBox()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.btnHelp = New System.Windows.Forms.Button()
@@ -70,7 +70,7 @@ Partial Class Form1
         Me.grpSendReceive.SuspendLayout()
         CType(Me.numInterval, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numCycles, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.grpCacl.SuspendLayout()
+        Me.grpCalc.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -402,32 +402,32 @@ Partial Class Form1
         Me.btnClearCalc.Text = "Clear"
         Me.btnClearCalc.UseVisualStyleBackColor = True
         '
-        'grpCacl
+        'grpCalc
         '
-        Me.grpCacl.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.grpCalc.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.grpCacl.Controls.Add(Me.GroupBox1)
-        Me.grpCacl.Controls.Add(Me.btnClearCalc)
-        Me.grpCacl.Controls.Add(Me.txtCalcRec)
-        Me.grpCacl.Controls.Add(Me.radFileOpen)
-        Me.grpCacl.Controls.Add(Me.chkTimeStamp)
-        Me.grpCacl.Controls.Add(Me.chkWriteToFile)
-        Me.grpCacl.Controls.Add(Me.txtFolder)
-        Me.grpCacl.Controls.Add(Me.btnCreateFile)
-        Me.grpCacl.Controls.Add(Me.txtCalc5)
-        Me.grpCacl.Controls.Add(Me.txtCalc4)
-        Me.grpCacl.Controls.Add(Me.txtCalc3)
-        Me.grpCacl.Controls.Add(Me.txtCalc2)
-        Me.grpCacl.Controls.Add(Me.btnStopCalc)
-        Me.grpCacl.Controls.Add(Me.btnStartCalc)
-        Me.grpCacl.Controls.Add(Me.txtCalc1)
-        Me.grpCacl.Location = New System.Drawing.Point(306, 48)
-        Me.grpCacl.Name = "grpCacl"
-        Me.grpCacl.Size = New System.Drawing.Size(527, 368)
-        Me.grpCacl.TabIndex = 40
-        Me.grpCacl.TabStop = False
-        Me.grpCacl.Text = "Calculation Query (enter up to 5 calculations to run each cycle)"
+        Me.grpCalc.Controls.Add(Me.GroupBox1)
+        Me.grpCalc.Controls.Add(Me.btnClearCalc)
+        Me.grpCalc.Controls.Add(Me.txtCalcRec)
+        Me.grpCalc.Controls.Add(Me.radFileOpen)
+        Me.grpCalc.Controls.Add(Me.chkTimeStamp)
+        Me.grpCalc.Controls.Add(Me.chkWriteToFile)
+        Me.grpCalc.Controls.Add(Me.txtFolder)
+        Me.grpCalc.Controls.Add(Me.btnCreateFile)
+        Me.grpCalc.Controls.Add(Me.txtCalc5)
+        Me.grpCalc.Controls.Add(Me.txtCalc4)
+        Me.grpCalc.Controls.Add(Me.txtCalc3)
+        Me.grpCalc.Controls.Add(Me.txtCalc2)
+        Me.grpCalc.Controls.Add(Me.btnStopCalc)
+        Me.grpCalc.Controls.Add(Me.btnStartCalc)
+        Me.grpCalc.Controls.Add(Me.txtCalc1)
+        Me.grpCalc.Location = New System.Drawing.Point(306, 48)
+        Me.grpCalc.Name = "grpCalc"
+        Me.grpCalc.Size = New System.Drawing.Size(527, 368)
+        Me.grpCalc.TabIndex = 40
+        Me.grpCalc.TabStop = False
+        Me.grpCalc.Text = "Calculation Query (enter up to 5 calculations to run each cycle)"
         '
         'GroupBox1
         '
@@ -471,7 +471,7 @@ Partial Class Form1
         Me.ClientSize = New System.Drawing.Size(845, 427)
         Me.Controls.Add(Me.btnHelp)
         Me.Controls.Add(Me.PictureBox1)
-        Me.Controls.Add(Me.grpCacl)
+        Me.Controls.Add(Me.grpCalc)
         Me.Controls.Add(Me.grpSendReceive)
         Me.Controls.Add(Me.grpCapture)
         Me.Controls.Add(Me.grpConnect)
@@ -485,8 +485,8 @@ Partial Class Form1
         Me.grpSendReceive.PerformLayout()
         CType(Me.numInterval, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.numCycles, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.grpCacl.ResumeLayout(False)
-        Me.grpCacl.PerformLayout()
+        Me.grpCalc.ResumeLayout(False)
+        Me.grpCalc.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)
         Me.GroupBox1.PerformLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
@@ -530,7 +530,7 @@ Partial Class Form1
     Friend WithEvents radFileOpen As System.Windows.Forms.RadioButton
     Friend WithEvents txtCalcRec As System.Windows.Forms.TextBox
     Friend WithEvents btnClearCalc As System.Windows.Forms.Button
-    Friend WithEvents grpCacl As System.Windows.Forms.GroupBox
+    Friend WithEvents grpCalc As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents btnHelp As System.Windows.Forms.Button
