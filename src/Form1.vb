@@ -12,7 +12,6 @@ Partial Public Class Form1
 
     Dim IntervalNum As Single
     Dim IntervalUnit As Single
-    Dim IntervalValue As Single
 
     Dim Reply As String = ""
     Dim ReplyString As String = ""
